@@ -181,6 +181,7 @@ namespace AssemblyReader
           }         
         }
       }
+      WriteReferencedTypes();
 
       xmlWriter.WriteEndElement();
       return success;
@@ -207,6 +208,9 @@ namespace AssemblyReader
       // Interfaces and System.Object have no base type, so an empty element is written in that
       // case.
       xmlWriter.WriteElementString("BaseType", baseType != null ? type.BaseType.FullName : "" );
+      if( baseType != null ) {
+        AddReferenceType(baseType.FullName);
+      }
       xmlWriter.WriteElementString("IsClass", XmlConvert.ToString(type.IsClass));
       // Matches only strict subclasses of System.Exception, so System.Exception itself reports
       // false.

@@ -3,8 +3,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 /// <summary>
 /// Derives from MarshalByRefObject so .NET Remoting can stand a transparent proxy in for it; only
@@ -60,8 +58,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 public interface Comparable {
 
@@ -80,8 +76,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 public interface EJBHome: java.rmi.Remote {
 
@@ -114,8 +108,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 /// <summary>
 /// Each getter and setter is a separate remote call, so reading all fields of one entry costs
@@ -174,8 +166,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 public interface CDCollection: javax.ejb.EJBObject, java.rmi.Remote {
 
@@ -206,8 +196,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 public interface CDCollectionHome: javax.ejb.EJBHome, java.rmi.Remote {
 
@@ -226,8 +214,6 @@ using System.Net.Sockets;
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Proxies;
-using vmw.@internal.rmi.exc;
-using vmw.@internal.rmi.stubs;
 
 /// <summary>
 /// Entries are keyed by the int id, the same value create and findByPrimaryKey take.

@@ -11,6 +11,7 @@ namespace com.ixrivik.janet.GenService
 	using System.Threading;
 	using System.Text;
 	using System.ServiceProcess;
+	using System.Configuration.Install;
 	using Microsoft.Win32;
 
 	public class MultiCastRegServer
