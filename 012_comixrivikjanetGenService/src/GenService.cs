@@ -333,8 +333,8 @@ namespace com.ixrivik.janet.GenService
 			{
 				String ImagePath = tmp.ToString();
 
-				// find the last \ to strip off the executable name
-				int lastChar = ImagePath.LastIndexOf('\\');
+				// find the last directory separator to strip off the executable name
+				int lastChar = ImagePath.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
 			
 				if(lastChar > 0)
 				{

@@ -62,7 +62,7 @@ namespace com.ixrivik.janet.genjava {
 				//We got back the Literal Windows ServiceName
 				String strKeyValue = keyValue.ToString();
 				//Remove the Window Service EXE name, returning the Bin folder. Then add our reader name
-				int i = strKeyValue.LastIndexOf('\\');
+				int i = strKeyValue.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
 				if (i>0) {
 					RetVal = strKeyValue.Substring(0,i+1) + ReaderEXEName;
 				}
