@@ -30,10 +30,10 @@ namespace Tests
             return Path.Combine(Root, "out", name);
         }
 
-        /// <summary>Starts a program in its output folder: "mono EXE ARGUMENTS" unless another command is given.</summary>
+        /// <summary>Starts a program in its output folder: "mono EXE ARGUMENTS" unless another command (and no EXE) is given.</summary>
         public static Process Start(string name, string exe, string arguments, string command = "mono", string eventLog = null)
         {
-            var info = new ProcessStartInfo(command, "\"" + exe + "\" " + arguments) {
+            var info = new ProcessStartInfo(command, (exe == null ? "" : "\"" + exe + "\" ") + arguments) {
                 WorkingDirectory = Out(name),
                 UseShellExecute = false,
                 RedirectStandardInput = true,
