@@ -33,16 +33,20 @@ namespace JavaServer
         }
     }
 
-    public class HelloJanetHomeBean : Bean, HelloJanetHome
+    /// <summary>A home whose remove releases one of the beans that it created.</summary>
+    public class HomeBean : Bean
+    {
+        public void remove(Object param1)
+        {
+            ((RemovableBean)param1).remove();
+        }
+    }
+
+    public class HelloJanetHomeBean : HomeBean, HelloJanetHome
     {
         public HelloJanet create()
         {
             return new HelloJanetBean();
-        }
-
-        public void remove(Object param1)
-        {
-            ((RemovableBean)param1).remove();
         }
     }
 
@@ -54,16 +58,11 @@ namespace JavaServer
         }
     }
 
-    public class CDCollectionHomeBean : Bean, CDCollectionHome
+    public class CDCollectionHomeBean : HomeBean, CDCollectionHome
     {
         public CDCollection create()
         {
             return new CDCollectionBean();
-        }
-
-        public void remove(Object param1)
-        {
-            ((RemovableBean)param1).remove();
         }
     }
 
