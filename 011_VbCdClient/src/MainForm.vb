@@ -8,7 +8,7 @@ Partial Public Class MainForm
 
     Private cdCollection As CDCollection
     ''' <summary>
-    ''' Shared and kept only in memory, so each run numbers new discs from 0 again.
+    ''' Shared; Load sets it past the highest id already stored, so a new disc never takes a stored id.
     ''' </summary>
     Private Shared id As Integer
 
@@ -34,6 +34,12 @@ Partial Public Class MainForm
 
         ' Every button handler calls this instance. If Load fails, it stays Nothing.
         cdCollection = home.create()
+
+        ' number new discs on from those already stored
+        Dim c As CD
+        For Each c In cdCollection.findAll()
+            id = Math.Max(id, c.getId() + 1)
+        Next
     End Sub
 
     Private Sub search(ByVal searchString As String)
@@ -76,8 +82,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub MainForm_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        ' Releases the server-side instance created in MainForm_Load.
-        cdCollection.remove()
+        ' Releases the server-side instance created in MainForm_Load, if Load got that far.
+        If cdCollection IsNot Nothing Then cdCollection.remove()
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click

@@ -68,7 +68,8 @@ namespace JavaServer
 
     public class CDCollectionBean : RemovableBean, CDCollection
     {
-        readonly List<CDBean> cds = new List<CDBean>();
+        /// <summary>The server's discs, which every collection shares, as entity beans in a database are.</summary>
+        static readonly List<CDBean> cds = new List<CDBean>();
 
         public void addCd(int param1, string param2, string param3, string param4, string param5)
         {

@@ -60,13 +60,14 @@ Public Class CdCatalogueTests
     End Sub
 
     <Fact>
-    Public Sub EachRunNumbersItsDiscsFromZero()
+    Public Sub ARestartedClientNumbersItsDiscsOnFromTheStoredOnes()
         For run As Integer = 1 To 2
             Dim form As FormDriver = OpenCatalogue()
+            If run = 1 Then form.Click("btnDel")
             Add(form, "Title " & run, "Artist")
             Add(form, "Other " & run, "Artist")
 
-            Assert.Equal({0, 1}, form.Collection().findAll().Select(Function(cd) cd.getId()))
+            Assert.Equal(Enumerable.Range(0, 2 * run), form.Collection().findAll().Select(Function(cd) cd.getId()))
             form.Close()
         Next
     End Sub
