@@ -35,9 +35,9 @@ namespace Sample {
             return path;
         }
 
-        static string Read(string argument)
+        static string Read(string argument, string eventLog = null)
         {
-            return Parts.Run("AssemblyReader", "AssemblyReader.exe", argument);
+            return Parts.Run("AssemblyReader", "AssemblyReader.exe", argument, eventLog: eventLog);
         }
 
         [Fact]
@@ -71,6 +71,10 @@ namespace Sample {
         public void PrintsTheErrorForNoArgumentOrNoAssembly()
         {
             Assert.Equal("Index was outside the bounds of the array.", Read(""));
+            // An event log that cannot be written to does not hide the error.
+            string unwritableLog = Path.Combine(Path.GetTempPath(), "not-a-folder.txt");
+            File.WriteAllText(unwritableLog, "");
+            Assert.Equal("Index was outside the bounds of the array.", Read("", unwritableLog));
             string text = Path.Combine(Path.GetTempPath(), "not-an-assembly.txt");
             File.WriteAllText(text, "plain text");
             string error = Read("\"" + text + "\"");

@@ -47,9 +47,9 @@ namespace Tests
         }
 
         /// <summary>Runs a program to its end, with input as its standard input, and returns its output.</summary>
-        public static string Run(string name, string exe, string arguments, string input = "", string command = "mono")
+        public static string Run(string name, string exe, string arguments, string input = "", string command = "mono", string eventLog = null)
         {
-            using (Process p = Start(name, exe, arguments, command)) {
+            using (Process p = Start(name, exe, arguments, command, eventLog)) {
                 p.StandardInput.Write(input);
                 p.StandardInput.Close();
                 var error = p.StandardError.ReadToEndAsync();

@@ -103,9 +103,11 @@ namespace AssemblyReader
         Console.Out.Write(outputData);
       } catch( Exception e ) {
         // Writing the event log entry can throw, for example when the source is not registered or
-        // the process lacks permission. An exception thrown here escapes Main before the message
-        // is echoed to the console.
-        EventLog.WriteEntry(serviceName, e.Message, EventLogEntryType.Error);
+        // the process lacks permission; the message is echoed to the console all the same.
+        try {
+          EventLog.WriteEntry(serviceName, e.Message, EventLogEntryType.Error);
+        } catch( Exception ) {
+        }
         Console.Out.Write( e.Message );
       }
       Console.Out.Flush();
