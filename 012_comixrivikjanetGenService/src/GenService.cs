@@ -90,8 +90,8 @@ namespace com.ixrivik.janet.GenService
 					// receive the udp broadcast
 					mcastSocket.Receive(receivebuffer);
 
-					// Initialize Random object with a seed value
-					Random ran_gen = new Random(256);
+					// Initialize Random object from the clock, so that servers wait for different times
+					Random ran_gen = new Random();
 
 					String incoming_mcast = ascii_encoding.GetString(receivebuffer, 0, receivebuffer.Length);
 
@@ -108,8 +108,14 @@ namespace com.ixrivik.janet.GenService
 				}
 
 			}
-			catch(Exception)
+			catch(ThreadAbortException)
 			{
+			}
+			catch(Exception e)
+			{
+				// the listener has stopped: say why, and no longer report it running
+				m_bIsRunning = false;
+				AssemblyAccess.ReportError("Multicast listener stopped: " + e.Message);
 			}
 			finally
 			{
@@ -254,8 +260,8 @@ namespace com.ixrivik.janet.GenService
 				Console.Write("Starting GenService as a Debug Application\r\n");
 
 				// if run in debug mode, we want to be able to specify a different configure file
-				// for testing
-				RemotingConfiguration.Configure(args[1]);
+				// for testing; without one, GenService.config in the working folder
+				RemotingConfiguration.Configure(args.Length > 1 ? args[1] : "GenService.config");
 
 				// HACK: for some reason on windows 2000, we have to explicitly tell the socket
 				// to start listening to multicast udp packets
@@ -328,10 +334,16 @@ namespace com.ixrivik.janet.GenService
 
 			RegistryKey RK = Registry.LocalMachine;
 			RK = RK.OpenSubKey("SYSTEM\\CurrentControlSet\\Services\\"+ServiceName);
-			Object tmp = RK.GetValue("ImagePath");
+			Object tmp = null;
+			if(RK != null)
+			{
+				tmp = RK.GetValue("ImagePath");
+				RK.Close();
+			}
 			if(tmp != null)
 			{
-				String ImagePath = tmp.ToString();
+				// installers may put the path in quotes
+				String ImagePath = tmp.ToString().TrimStart('"');
 
 				// find the last directory separator to strip off the executable name
 				int lastChar = ImagePath.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
