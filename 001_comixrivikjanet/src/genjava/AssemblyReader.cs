@@ -46,9 +46,13 @@ namespace com.ixrivik.janet.genjava {
 			assemblyReader.Start();
 			assemblyReader.Refresh();
 
-			//Wait until the child process is finished up to 1 minute
-			String RetVal = assemblyReader.StandardOutput.ReadToEnd();
-			assemblyReader.WaitForExit(MaxWaitMS);
+			//Wait until the child process is finished up to 1 minute, else stop it
+			System.Threading.Tasks.Task<String> output = assemblyReader.StandardOutput.ReadToEndAsync();
+			if (!assemblyReader.WaitForExit(MaxWaitMS)) {
+				assemblyReader.Kill();
+			}
+			String RetVal = output.Result;
+			assemblyReader.Dispose();
 			return RetVal;
 		}
 
@@ -57,10 +61,14 @@ namespace com.ixrivik.janet.genjava {
 			//Get the path to the GenService assembly
 			Microsoft.Win32.RegistryKey regLM = Microsoft.Win32.Registry.LocalMachine;
 			regLM = regLM.OpenSubKey(@"SYSTEM\CurrentControlSet\Services\"+ServiceName);
-			Object keyValue = regLM.GetValue("ImagePath");
+			Object keyValue = null;
+			if (regLM != null) {
+				keyValue = regLM.GetValue("ImagePath");
+				regLM.Close();
+			}
 			if (keyValue !=null) {
-				//We got back the Literal Windows ServiceName
-				String strKeyValue = keyValue.ToString();
+				//We got back the Literal Windows ServiceName, which installers may put in quotes
+				String strKeyValue = keyValue.ToString().TrimStart('"');
 				//Remove the Window Service EXE name, returning the Bin folder. Then add our reader name
 				int i = strKeyValue.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
 				if (i>0) {
