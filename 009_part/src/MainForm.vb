@@ -46,7 +46,10 @@ Public Class MainForm
 		' Each click creates its own bean and removes it after the single call, so no bean is held
 		' between clicks.
 		Me.helloJanetRemote = Me.home.create()
-		MsgBox("Borland Application Server EJB says: " & Me.helloJanetRemote.hello(Me.tbName.Text))
-		Me.helloJanetRemote.remove()
+		Try
+			MsgBox("Borland Application Server EJB says: " & Me.helloJanetRemote.hello(Me.tbName.Text))
+		Finally
+			Me.helloJanetRemote.remove()
+		End Try
 	End Sub
 End Class
