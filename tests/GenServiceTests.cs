@@ -18,8 +18,14 @@ namespace Tests
 
         public GenServiceFixture()
         {
-            Parts.Run("GenService", Path.Combine(Parts.Root, "stubs", "register-genservice.sh"), "GenService.exe", command: "bash");
+            Register();
             service = Parts.StartServer("GenService", "GenService.exe", "--no-daemon -l:" + Path.Combine(EventLog, "lock"), 8085, "mono-service", EventLog);
+        }
+
+        /// <summary>Writes GenService's ImagePath, where it finds AssemblyReader.exe, as the README does.</summary>
+        public static void Register()
+        {
+            Parts.Run("GenService", Path.Combine(Parts.Root, "stubs", "register-genservice.sh"), "GenService.exe", command: "bash");
         }
 
         public void Dispose()
@@ -79,6 +85,7 @@ namespace Tests
         [Fact]
         public void DebugModeServesTheJavaClientThatFindsItByQuery()
         {
+            GenServiceFixture.Register();
             using (Process service = Parts.StartServer("GenService", "GenService.exe", "debug_janet GenService.config", 8085)) {
                 try {
                     string output = Parts.Run("JavaClient", "JavaClient.exe", "genservice " + Path.Combine(Parts.Out("HelloWorld"), "HelloWorld.dll"));
