@@ -267,8 +267,8 @@ namespace AssemblyReader
       }
 
       Type[] interfaces = type.GetInterfaces();
-      foreach( Type interface0 in interfaces ) {
-        success = WriteInterface(interface0);
+      foreach( Type interfaceType in interfaces ) {
+        success = WriteInterface(interfaceType);
         if(success == false) {
           break;
         }
@@ -382,17 +382,17 @@ namespace AssemblyReader
     /// <summary>
     /// Always succeeds and writes nothing, so events never appear in the output.
     /// </summary>
-    private bool WriteEvent(EventInfo event0) {
+    private bool WriteEvent(EventInfo eventInfo) {
       bool success = true;
       return success;
     }
 
-    private bool WriteInterface(Type interface0) {
+    private bool WriteInterface(Type interfaceType) {
       bool success = true;
 
       xmlWriter.WriteStartElement("Interface");
-      xmlWriter.WriteAttributeString("id", interface0.FullName);
-      xmlWriter.WriteElementString("Name", interface0.FullName);
+      xmlWriter.WriteAttributeString("id", interfaceType.FullName);
+      xmlWriter.WriteElementString("Name", interfaceType.FullName);
       xmlWriter.WriteEndElement();
 
       return success;
