@@ -33,8 +33,7 @@ namespace csharp_server
     public string ReverseString(string s) {
       char[] arr = s.ToCharArray();
       Array.Reverse(arr);
-      string retVal = new string(arr);
-      return retVal;
+      return new string(arr);
     }
 
     public string[] ReverseStringArray(string[] arr) {

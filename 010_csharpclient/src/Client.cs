@@ -19,13 +19,12 @@ namespace csharp_client
             Console.WriteLine(fact.helloWorld());
 
             // The cast fails if the server returns another type for this key.
-            ClassByReference byRefObj = (ClassByReference)(fact.getObject("Marshal-By-Ref"));
+            ClassByReference byRefObj = (ClassByReference)fact.getObject("Marshal-By-Ref");
             Console.WriteLine(byRefObj.helloWorld());
 
             // A by-value object is copied into this process, so reading type below makes no
             // further server call.
-            Object obj = fact.getObject("Marshal-By-Val");
-            ClassByValue valueObj = (ClassByValue)obj;
+            ClassByValue valueObj = (ClassByValue)fact.getObject("Marshal-By-Val");
             Console.WriteLine("Hello World!  From " + valueObj.type);
 
             try
