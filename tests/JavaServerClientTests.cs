@@ -129,7 +129,7 @@ namespace Tests
         [Fact]
         public void TheAccountExampleKeepsBalancesAndListsTheBigAccounts()
         {
-            string example = "-r:System.Runtime.Remoting -r:AccountProxy.dll ../../006_comixrivikjanet/account-example.csx";
+            string example = "-r:System.Runtime.Remoting -r:AccountProxy.dll ../../AccountProxy/account-example.csx";
             Parts.Run("AccountProxy", null, example, "small\n10\n5\n1\n1000\n", "csharp");
 
             string output = Parts.Run("AccountProxy", null, example, "big\n1000\n500\n200\n1000\n", "csharp");

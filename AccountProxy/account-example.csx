@@ -1,6 +1,6 @@
 // Example of AccountProxy.dll: reaches the accounts that the Java side serves, with the values
 // that the user types. From out/AccountProxy, with stubs/JavaServer started (see the README):
-//   csharp -r:System.Runtime.Remoting -r:AccountProxy.dll ../../006_comixrivikjanet/account-example.csx
+//   csharp -r:System.Runtime.Remoting -r:AccountProxy.dll ../../AccountProxy/account-example.csx
 using System.Runtime.Remoting;
 using System.Runtime.Remoting.Channels;
 using System.Runtime.Remoting.Channels.Tcp;
